@@ -53,3 +53,16 @@ Namespace My
         End Property
     End Class
 End Namespace
+
+Namespace My
+    
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        Friend ReadOnly Property Settings() As Global.WindowsApplication62.My.MySettings
+            Get
+                Return Global.WindowsApplication62.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace

@@ -1,0 +1,28 @@
+Public Class CompressDirTest
+    <Fact>
+    Public Sub PacksEveryFileUnderItsRelativePath()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        Directory.CreateDirectory(Path.Combine(folder, "sub"))
+        File.WriteAllText(Path.Combine(folder, "a.txt"), "alpha")
+        File.WriteAllText(Path.Combine(folder, "sub", "b.txt"), "beta")
+
+        Using form As New WindowsApplication62.Form1
+            form.CompressFile(folder, folder & ".zip")
+        End Using
+
+        Dim contents As New Dictionary(Of String, String)
+        Using zip As Package = Package.Open(folder & ".zip", FileMode.Open, FileAccess.Read)
+            For Each part As PackagePart In zip.GetParts()
+                Using reader As New StreamReader(part.GetStream())
+                    contents.Add(part.Uri.OriginalString, reader.ReadToEnd())
+                End Using
+            Next
+        End Using
+        Directory.Delete(folder, True)
+        File.Delete(folder & ".zip")
+
+        Assert.Equal(2, contents.Count)
+        Assert.Equal("alpha", contents("/a.txt"))
+        Assert.Equal("beta", contents("/sub/b.txt"))
+    End Sub
+End Class
