@@ -1,8 +1,9 @@
 Public Class Form1
     Sub CompressFile(ByVal Path As String, ByVal FN As String)
+        Dim zp As System.IO.Packaging.ZipPackage = Nothing
         Try
 
-            Dim zp As System.IO.Packaging.ZipPackage = CType(System.IO.Packaging.Package.Open(FN, IO.FileMode.Create), System.IO.Packaging.ZipPackage)
+            zp = CType(System.IO.Packaging.Package.Open(FN, IO.FileMode.Create), System.IO.Packaging.ZipPackage)
 
 
             Dim ln As New List(Of String)
@@ -44,6 +45,9 @@ Public Class Form1
             zp.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            ' Closes the package after an error too, so the partial archive is written and released.
+            If zp IsNot Nothing Then zp.Close()
         End Try
     End Sub
 
